@@ -1,0 +1,1 @@
+This page is compiled into bin/App.dll; the file only marks its address.
