@@ -3,14 +3,12 @@ Namespace galnevex.Dashboard
 ''' Code-behind of GaugeGraphBlack.aspx: the gauge rises from TheEmptyData to TheData.
 ''' </summary>
 Public Class GaugeGraphBlack
-    Inherits Page
+    Inherits TableGraphPage
 
-    Public TheEmptyData, MixRedLine, TheData, TheTooltip, Titutlo As String
+    Public TheEmptyData, MixRedLine, TheTooltip, Titutlo As String
 
     Private Sub Page_Load(ByVal sender As Object, ByVal e As EventArgs) Handles Me.Load
-        Dim rows = GraphData.Rows(Request("data"))
-        TheData = GraphData.ScriptArray(rows, 1)
-        TheEmptyData = GraphData.ScriptArray(rows, 1, True)
+        TheEmptyData = GraphData.ScriptArray(GraphData.Rows(Request("data")), 1, True)
         MixRedLine = GraphData.ScriptValue(Request("red"))
         ' The tooltip lands in double-quoted attributes and the title in the span's text.
         TheTooltip = HttpUtility.HtmlEncode(Request("tooltip"))

@@ -1,14 +1,13 @@
 Namespace galnevex.Dashboard
 ''' <summary>
-''' Code-behind of MultipleBarGraphBlack.aspx: one bar a column after the first, for each row.
+''' Code-behind of MultipleBarGraphBlack.aspx: one bar for each column after the first, in each row.
 ''' </summary>
 Public Class MultipleBarGraphBlack
-    Inherits Page
+    Inherits TableGraphPage
 
-    Public TheData, Titutlo As String
+    Public Titutlo As String
 
     Private Sub Page_Load(ByVal sender As Object, ByVal e As EventArgs) Handles Me.Load
-        TheData = GraphData.ScriptArray(GraphData.Rows(Request("data")), 1)
         ' The title lands inside a single-quoted script string.
         Titutlo = HttpUtility.JavaScriptStringEncode(Request("title"))
     End Sub
