@@ -10,7 +10,7 @@ Public Class DonutGraphBlack
 
     Private Sub Page_Load(ByVal sender As Object, ByVal e As EventArgs) Handles Me.Load
         Dim rows = GraphData.Rows(Request("data"))
-        Dim headings = If(rows.Length > 0, rows(0), New String() {})
+        Dim headings = If(rows.FirstOrDefault(), New String() {})
         Column1 = "'string', " & GraphData.ScriptString(headings.ElementAtOrDefault(0))
         Column2 = "'number', " & GraphData.ScriptString(headings.ElementAtOrDefault(1))
         TheData = GraphData.ScriptArray(rows.Skip(1), 0)
