@@ -6,7 +6,7 @@ Imports galnevex.Dashboard
 
 Namespace ASP
 ''' <summary>
-''' Page class for DonutGraphBlack.aspx. Column1, Column2, TheData and Titutlo come from the
+''' Page class for DonutGraphBlack.aspx. Column1, Column2, TheData and Titulo come from the
 ''' DonutGraphBlack base.
 ''' </summary>
 Public Class webcomponent_graph_donutgraphblack_aspx
@@ -70,7 +70,7 @@ Public Class webcomponent_graph_donutgraphblack_aspx
         __w.Write(");" & vbCrLf & vbCrLf & "            var options = {" & vbCrLf & "                pieSliceText: 'label'," & vbCrLf & "                backgroundColor: { fill: '#192B37' }," & vbCrLf & "                'title': '")
         ' The title is written inside a single-quoted script string, so a quote or line break in
         ' it would end the string early.
-        __w.Write(Titutlo)
+        __w.Write(Titulo)
         ' This chunk ends at 2220+561 = 2781, where the line page starts.
         Me.WriteUTF8ResourceString(__w, 2220, 561, True)
     End Sub

@@ -71,7 +71,7 @@ Public Class webcomponent_graph_donutgraphdtblack_aspx
         __w.Write(");" & vbCrLf & vbCrLf & "            var options = {" & vbCrLf & "                pieSliceText: 'label'," & vbCrLf & "                backgroundColor: { fill: '#192B37' }," & vbCrLf & "                'title': '")
         ' The title sits inside a single-quoted script string, so a quote or line break would end
         ' it early.
-        __w.Write(Titutlo)
+        __w.Write(Titulo)
         ' The closing chunk is 586 long, against 561 on the plain page. It runs to 14270+586 =
         ' 14856.
         Me.WriteUTF8ResourceString(__w, 14270, 586, True)

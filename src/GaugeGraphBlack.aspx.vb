@@ -76,7 +76,7 @@ Public Class webcomponent_graph_gaugegraphblack_aspx
         ' double-quoted attribute.
         __w.Write(TheTooltip)
         __w.Write(""">")
-        __w.Write(Titutlo)
+        __w.Write(Titulo)
         __w.Write("</span>" & vbCrLf & "    <div id=""chart_div"" style=""width:180px; height:120px; padding-left:24px;"" title=""")
         __w.Write(TheTooltip)
         __w.Write("""></div>" & vbCrLf & "</body>" & vbCrLf & "</html>" & vbCrLf)

@@ -6,7 +6,7 @@ Imports galnevex.Dashboard
 
 Namespace ASP
 ''' <summary>
-''' Page class for MultipleBarGraphBlack.aspx. It writes TheData and Titutlo from the
+''' Page class for MultipleBarGraphBlack.aspx. It writes TheData and Titulo from the
 ''' MultipleBarGraphBlack base.
 ''' </summary>
 Public Class webcomponent_graph_multiplebargraphblack_aspx
@@ -62,9 +62,9 @@ Public Class webcomponent_graph_multiplebargraphblack_aspx
         ' The order of writes must follow the template. TheData comes before the title.
         __w.Write(TheData)
         Me.WriteUTF8ResourceString(__w, 5438, 279, True)
-        ' Titutlo is written unchanged between two chunks, so it must be valid text at that point
+        ' Titulo is written unchanged between two chunks, so it must be valid text at that point
         ' of the template.
-        __w.Write(Titutlo)
+        __w.Write(Titulo)
         Me.WriteUTF8ResourceString(__w, 5717, 930, True)
     End Sub
 

@@ -6,7 +6,7 @@ Imports galnevex.Dashboard
 
 Namespace ASP
 ''' <summary>
-''' Page class for MultipleBarGraphDTBlack.aspx. It writes TheData and Titutlo from the
+''' Page class for MultipleBarGraphDTBlack.aspx. It writes TheData and Titulo from the
 ''' MultipleBarGraphDTBlack base.
 ''' </summary>
 Public Class webcomponent_graph_multiplebargraphdtblack_aspx
@@ -61,9 +61,9 @@ Public Class webcomponent_graph_multiplebargraphdtblack_aspx
         Me.WriteUTF8ResourceString(__w, 11210, 758, True)
         __w.Write(TheData)
         Me.WriteUTF8ResourceString(__w, 11968, 279, True)
-        ' Titutlo is placed unchanged between chunks, so it must be valid at that point of the
+        ' Titulo is placed unchanged between chunks, so it must be valid at that point of the
         ' template.
-        __w.Write(Titutlo)
+        __w.Write(Titulo)
         ' The closing chunk is 965 long, against 930 on the plain page. It runs to 12247+965 =
         ' 13212.
         Me.WriteUTF8ResourceString(__w, 12247, 965, True)

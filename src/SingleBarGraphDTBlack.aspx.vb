@@ -6,7 +6,7 @@ Imports galnevex.Dashboard
 
 Namespace ASP
 ''' <summary>
-''' Page class for SingleBarGraphDTBlack.aspx. It writes TheData, Titutlo and maxValue from the
+''' Page class for SingleBarGraphDTBlack.aspx. It writes TheData, Titulo and maxValue from the
 ''' SingleBarGraphDTBlack base.
 ''' </summary>
 Public Class webcomponent_graph_singlebargraphdtblack_aspx
@@ -59,7 +59,7 @@ Public Class webcomponent_graph_singlebargraphdtblack_aspx
         ' The write order must match the template: data first, then title, then maxValue.
         __w.Write(TheData)
         Me.WriteUTF8ResourceString(__w, 15614, 302, True)
-        __w.Write(Titutlo)
+        __w.Write(Titulo)
         Me.WriteUTF8ResourceString(__w, 15916, 325, True)
         ' maxValue is written unchanged into the template, so its text must be valid at that point
         ' of the script.

@@ -6,7 +6,7 @@ Namespace galnevex.Dashboard
 Public Class DonutGraphBlack
     Inherits Page
 
-    Public Column1, Column2, TheData, Titutlo As String
+    Public Column1, Column2, TheData, Titulo As String
 
     Private Sub Page_Load(ByVal sender As Object, ByVal e As EventArgs) Handles Me.Load
         Dim rows = GraphData.Rows(Request("data"))
@@ -15,7 +15,7 @@ Public Class DonutGraphBlack
         Column2 = "'number', " & GraphData.ScriptString(headings.ElementAtOrDefault(1))
         TheData = GraphData.ScriptArray(rows.Skip(1), 0)
         ' The title lands inside a single-quoted script string.
-        Titutlo = HttpUtility.JavaScriptStringEncode(Request("title"))
+        Titulo = HttpUtility.JavaScriptStringEncode(Request("title"))
     End Sub
 
 End Class

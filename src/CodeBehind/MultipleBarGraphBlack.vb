@@ -5,11 +5,11 @@ Namespace galnevex.Dashboard
 Public Class MultipleBarGraphBlack
     Inherits TableGraphPage
 
-    Public Titutlo As String
+    Public Titulo As String
 
     Private Sub Page_Load(ByVal sender As Object, ByVal e As EventArgs) Handles Me.Load
         ' The title lands inside a single-quoted script string.
-        Titutlo = HttpUtility.JavaScriptStringEncode(Request("title"))
+        Titulo = HttpUtility.JavaScriptStringEncode(Request("title"))
     End Sub
 
 End Class

@@ -5,11 +5,11 @@ Namespace galnevex.Dashboard
 Public Class SingleBarGraphDTBlack
     Inherits TableGraphPage
 
-    Public Titutlo, maxValue As String
+    Public Titulo, maxValue As String
 
     Private Sub Page_Load(ByVal sender As Object, ByVal e As EventArgs) Handles Me.Load
         ' The title lands inside a single-quoted script string, maxValue as a bare script value.
-        Titutlo = HttpUtility.JavaScriptStringEncode(Request("title"))
+        Titulo = HttpUtility.JavaScriptStringEncode(Request("title"))
         maxValue = GraphData.ScriptValue(Request("max"))
     End Sub
 
