@@ -65,9 +65,9 @@ Public Class webcomponent_graph_gaugegraphblack_aspx
         ' on its own.
         __w.Write(TheEmptyData)
         __w.Write(");" & vbCrLf & vbCrLf & "            var options = {" & vbCrLf & "                redFrom: ")
-        ' MixRedLine sits in the options object as the redFrom value, so it must be a bare script
+        ' MinRedLine sits in the options object as the redFrom value, so it must be a bare script
         ' value.
-        __w.Write(MixRedLine)
+        __w.Write(MinRedLine)
         ' This page's ranges end at 696+466 = 1162, where the donut page's first chunk begins.
         Me.WriteUTF8ResourceString(__w, 696, 466, True)
         __w.Write(TheData)

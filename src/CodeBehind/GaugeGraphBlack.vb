@@ -5,11 +5,11 @@ Namespace galnevex.Dashboard
 Public Class GaugeGraphBlack
     Inherits TableGraphPage
 
-    Public TheEmptyData, MixRedLine, TheTooltip, Titulo As String
+    Public TheEmptyData, MinRedLine, TheTooltip, Titulo As String
 
     Private Sub Page_Load(ByVal sender As Object, ByVal e As EventArgs) Handles Me.Load
         TheEmptyData = GraphData.ScriptArray(GraphData.Rows(Request("data")), 1, True)
-        MixRedLine = GraphData.ScriptValue(Request("red"))
+        MinRedLine = GraphData.ScriptValue(Request("red"))
         ' The tooltip lands in double-quoted attributes and the title in the span's text.
         TheTooltip = HttpUtility.HtmlEncode(Request("tooltip"))
         Titulo = HttpUtility.HtmlEncode(Request("title"))
