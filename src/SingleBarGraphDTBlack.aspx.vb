@@ -1,7 +1,5 @@
-Imports System.Data.SqlClient
 Imports Microsoft.VisualBasic
 Imports System.Web.UI
-Imports System.Web.UI.WebControls
 Imports galnevex.Dashboard
 
 Namespace ASP
